@@ -120,6 +120,37 @@ Public Class Form_Main
 
 #Region "Buttons"
 
+    Private Sub Timer_Start()
+        Date_Start = My.Computer.Clock.LocalTime
+
+        ' Time waits for the next Num_Hours:Num_Minutes, Inactivity for Num_Inactive minutes
+        ' without the mouse moving, and any other mode counts down Num_Value in cb_Format units.
+        If cb_mode.Text = "Time" Then
+            Date_Action = Date_Start.Date.AddHours(Num_Hours.Value).AddMinutes(Num_Minutes.Value)
+            If Date_Action < Date_Start Then Date_Action = Date_Action.AddDays(1)
+        ElseIf cb_mode.Text = "Inactivity" Then
+            Date_Action = Date_Start.AddMinutes(Num_Inactive.Value)
+            Timer_Activity.Start()
+        ElseIf cb_Format.Text = "Hours" Then
+            Date_Action = Date_Start.AddHours(Num_Value.Value)
+        Else
+            Date_Action = Date_Start.AddMinutes(Num_Value.Value)
+        End If
+
+        Num_Hours.Enabled = False
+        Num_Minutes.Enabled = False
+        Num_Value.Enabled = False
+        cb_Format.Enabled = False
+        cb_mode.Enabled = False
+
+        Label_Time_Left.Show()
+
+        ' Timer_Finished stops Timer_Refresh, so a run after an action starts it again.
+        Timer_Refresh.Start()
+
+        Active = True
+    End Sub
+
     Private Sub Timer_Stop()
         Num_Hours.Enabled = True
         Num_Minutes.Enabled = True
@@ -238,6 +269,16 @@ Public Class Form_Main
                 Timer_Finished()
             End If
         End If
+    End Sub
+
+    Private Sub Timer_Activity_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' A mouse move since the last tick starts the span of inactivity again.
+        MousePosition_Cur = MousePosition
+        If MousePosition_Cur <> MousePosition_Old Then
+            Date_Start = My.Computer.Clock.LocalTime
+            Date_Action = Date_Start.AddMinutes(Num_Inactive.Value)
+        End If
+        MousePosition_Old = MousePosition_Cur
     End Sub
 
     Private Sub Num_Hours_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Num_Hours.ValueChanged
