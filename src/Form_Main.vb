@@ -33,6 +33,8 @@ Public Class Form_Main
 
     Private Sub Settings_Save()
         My.Settings.Time_Value = Num_Value.Value
+        My.Settings.Time_Inactivity = Num_Inactive.Value
+        My.Settings.Time_Mode = cb_mode.Text
         My.Settings.Save()
     End Sub
 

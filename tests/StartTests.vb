@@ -23,4 +23,22 @@ Public Class StartTests
         Assert.Equal(Preset.ToString("HH"), Form.Label_Action_Hours.Text)
     End Sub
 
+    <Fact>
+    Public Sub Close_SavesModeInactivityAndCountdown_AndTheNextStartReadsThemBack()
+        Start()
+        Form.cb_mode.SelectedItem = "Inactivity"
+        Form.Num_Inactive.Value = 45
+        Form.Num_Value.Value = 20
+        Raise(Form.btn_close, "OnClick")
+        Assert.True(Form.IsDisposed)
+
+        Global.Sleep_Timer.My.MySettings.Default.Reload()
+        Start()
+        Assert.Equal("Inactivity", Form.cb_mode.Text)
+        Assert.Equal(45D, Form.Num_Inactive.Value)
+        Assert.Equal(20D, Form.Num_Value.Value)
+        Assert.True(Form.Panel_Inactivity.Visible)
+        Assert.False(Form.Panel_Countdown.Visible)
+    End Sub
+
 End Class
