@@ -63,13 +63,13 @@ Public MustInherit Class FormTest
     ''' ten seconds; half a second more lets a surplus line show.
     ''' </summary>
     Protected Function StubLines(expected As Integer) As String()
-        Dim Waited As New Stopwatch()
-        Waited.Start()
-        Do While Waited.ElapsedMilliseconds < 10000 AndAlso (Not File.Exists(StubLog) OrElse File.ReadAllLines(StubLog).Length < expected)
+        Dim Waited As Stopwatch = Stopwatch.StartNew()
+        Dim Lines As Func(Of String()) = Function() If(File.Exists(StubLog), File.ReadAllLines(StubLog), New String() {})
+        Do While Lines().Length < expected AndAlso Waited.ElapsedMilliseconds < 10000
             Threading.Thread.Sleep(50)
         Loop
         Threading.Thread.Sleep(500)
-        Return If(File.Exists(StubLog), File.ReadAllLines(StubLog), New String() {})
+        Return Lines()
     End Function
 
 End Class
