@@ -22,11 +22,10 @@ Public MustInherit Class FormTest
         Environment.SetEnvironmentVariable("SLEEP_TIMER_STUB_LOG", StubLog)
     End Sub
 
-    Protected Function Start() As Form_Main
+    Protected Sub Start()
         Form = New Form_Main()
         Form.Show()
-        Return Form
-    End Function
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form?.Dispose()
