@@ -9,9 +9,8 @@ Public Class ActionTests
     Public Sub FinishedTimer_SavesTheSettingsAndRunsTheChosenActionOnce(action As String, command As String)
         Start()
         Form.cb_action.Text = action
-        Form.cb_mode.Text = "Countdown"
         Form.Num_Value.Value = 25
-        Raise(Form.btn_play, "OnClick")
+        Play("Countdown")
         Field("Date_Action") = Date.Now.AddSeconds(-1)
         Tick(Form.Timer_Refresh)
         Tick(Form.Timer_Refresh)

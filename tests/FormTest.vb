@@ -38,6 +38,12 @@ Public MustInherit Class FormTest
         File.Delete(StubLog)
     End Sub
 
+    ''' <summary>Chooses a mode and clicks play.</summary>
+    Protected Sub Play(mode As String)
+        Form.cb_mode.Text = mode
+        Raise(Form.btn_play, "OnClick")
+    End Sub
+
     ''' <summary>Raises an event through the control's own On... method.</summary>
     Protected Shared Sub Raise(target As Object, onEvent As String, Optional args As EventArgs = Nothing)
         target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {If(args, EventArgs.Empty)})

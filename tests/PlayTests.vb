@@ -1,11 +1,6 @@
 Public Class PlayTests
     Inherits FormTest
 
-    Private Sub Play(mode As String)
-        Form.cb_mode.Text = mode
-        Raise(Form.btn_play, "OnClick")
-    End Sub
-
     <Theory>
     <InlineData("Minutes", 20, 20)>
     <InlineData("Hours", 5, 300)>
