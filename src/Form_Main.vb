@@ -147,9 +147,6 @@ Public Class Form_Main
 
         Label_Time_Left.Show()
 
-        ' Timer_Finished stops Timer_Refresh, so a run after an action starts it again.
-        Timer_Refresh.Start()
-
         Active = True
     End Sub
 
@@ -180,8 +177,9 @@ Public Class Form_Main
         ' process before FormClosed can save them.
         Settings_Save()
 
-        ' The timer is stopped first so a later tick cannot start the action again.
-        Timer_Refresh.Stop()
+        ' The run is stopped first so a later tick cannot start the action again, and the clock
+        ' keeps going and play starts a new run when the action leaves the program running.
+        Timer_Stop()
 
         ' These strings must match the cb_action items exactly. Any other text performs no action.
         If cb_action.Text = "Hybernate" Then
@@ -266,7 +264,7 @@ Public Class Form_Main
             End Try
 
             ' This runs after the label update, so the last label shown still reflects this tick.
-            ' Timer_Finished stops Timer_Refresh, so the action fires once.
+            ' Timer_Finished stops the run, so the action fires once.
             If Date_Action < My.Computer.Clock.LocalTime Then
                 Timer_Finished()
             End If

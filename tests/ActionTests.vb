@@ -26,7 +26,6 @@ Public Class ActionTests
         Raise(Form.btn_play, "OnClick")
         Field("Date_Action") = Date.Now.AddSeconds(-1)
         Tick(Form.Timer_Refresh)
-        Raise(Form.btn_stop, "OnClick")
         Raise(Form.btn_play, "OnClick")
         Field("Date_Action") = Date.Now.AddSeconds(-1)
         Tick(Form.Timer_Refresh)
