@@ -83,15 +83,15 @@ Public Class Form_Main
 
     Private Sub Action_Shutdown()
         ' The -f flag forces running applications to close without prompting.
-        Shell("shutdown.exe -s -f",,,)
+        Shell("shutdown.exe -s -f")
     End Sub
 
     Private Sub Action_Hybernate()
-        Shell("rundll32.exe powrprof.dll,SetSuspendState 1,1,0",,,)
+        Shell("rundll32.exe powrprof.dll,SetSuspendState 1,1,0")
     End Sub
 
     Private Sub Action_Restart()
-        Shell("shutdown.exe -r -f",,,)
+        Shell("shutdown.exe -r -f")
     End Sub
 
 #End Region
