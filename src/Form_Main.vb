@@ -237,7 +237,7 @@ Public Class Form_Main
             If Position_New.X < 20 Then
                 Position_New.X = 0
             End If
-            Me.Location = New Point(Position_New)
+            Me.Location = Position_New
         End If
     End Sub
 
